@@ -15,14 +15,14 @@ Public Class Options
             txtPassword.Text = Rules.Options.Password
 
             Select Case Rules.Options.Update
-                Case Rules.Options.UpdateType.xPlanWEB
+                Case Rules.Options.UpdateType.None
                     ' In this mode the path tab is removed and the save step writes no path, so
                     ' stored paths stay as they are.
                     TabControl1.TabPages.Remove(TabPath)
-                Case Rules.Options.UpdateType.welleVel_Connector
+                Case Rules.Options.UpdateType.Client
                     txtServerPath.Enabled = False
                     txtWelleVel_DirectoryPath.Text = Rules.Options.WelleVel_DirectoryPath
-                Case Rules.Options.UpdateType.xPlanToolkit
+                Case Rules.Options.UpdateType.Server
                     txtWelleVel_DirectoryPath.Enabled = False
                     txtServerPath.Text = Rules.Options.ServerPath
                 Case Rules.Options.UpdateType.Both
@@ -72,9 +72,9 @@ Public Class Options
             ' Only the paths shown for this mode are written. A disabled, unfilled box never
             ' overwrites its stored path with empty text.
             Select Case Rules.Options.Update
-                Case Rules.Options.UpdateType.welleVel_Connector
+                Case Rules.Options.UpdateType.Client
                     Rules.Options.WelleVel_DirectoryPath = txtWelleVel_DirectoryPath.Text
-                Case Rules.Options.UpdateType.xPlanToolkit
+                Case Rules.Options.UpdateType.Server
                     Rules.Options.ServerPath = txtServerPath.Text
                 Case Rules.Options.UpdateType.Both
                     Rules.Options.WelleVel_DirectoryPath = txtWelleVel_DirectoryPath.Text

@@ -191,7 +191,7 @@ Partial Public Class RecoveryPoint
             If Dialog.Show("Sei sicuro?", "Ripristinare il punto: " & recoveryDir.Text, MessageBoxButtons.YesNo, Dialog.Icon.Information) = Windows.Forms.DialogResult.Yes Then
                 Dim d As DirectoryInfo = CType(recoveryDir.Tag, DirectoryInfo)
 
-                If Options.Update = Options.UpdateType.Client Or Options.Update = Options.UpdateType.Both Then
+                If Rules.Options.Update = Rules.Options.UpdateType.Client Or Rules.Options.Update = Rules.Options.UpdateType.Both Then
 
                     Dim dirClient As New DirectoryInfo(Path.Combine(d.FullName, "Client"))
 
@@ -210,20 +210,20 @@ Partial Public Class RecoveryPoint
                         File.Copy(Path.Combine(dirClient.FullName, "WelleVel.exe"), Path.Combine(dir.FullName, "WelleVel.exe"), True)
                         File.Copy(Path.Combine(dirClient.FullName, "WelleVel_SDK.dll"), Path.Combine(dir.FullName, "WelleVel_SDK.dll"), True)
 
-                        Options.LoadLibrarys(dirClient)
+                        Rules.Options.LoadLibrarys(dirClient)
 
                     End If
 
                 End If
 
 
-                If Options.Update = Options.UpdateType.Server Or Options.Update = Options.UpdateType.Both Then
+                If Rules.Options.Update = Rules.Options.UpdateType.Server Or Rules.Options.Update = Rules.Options.UpdateType.Both Then
 
                     Dim dirServer As New DirectoryInfo(Path.Combine(d.FullName, "Server"))
 
                     If dirServer.Exists Then
 
-                        Dim dir As New DirectoryInfo(Options.ServerPath)
+                        Dim dir As New DirectoryInfo(Rules.Options.ServerPath)
                         Dim dirCommon As New DirectoryInfo(Path.Combine(dir.FullName, "Common"))
                         Dim dirEmpty As New DirectoryInfo(Path.Combine(dir.FullName, "Empty"))
                         Dim dirData As New DirectoryInfo(Path.Combine(dir.FullName, "Data"))

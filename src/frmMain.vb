@@ -22,13 +22,13 @@ Public Class frmMain
                 Me.btnEntity.Enabled = False
                 Me.lblUpdateType.BackColor = Color.Black
                 Me.lblUpdateType.Text = "NESSUNA"
-            Case Rules.Options.UpdateType.WelleVel
+            Case Rules.Options.UpdateType.Client
                 Me.lblUpdateType.BackColor = Color.Green
                 Me.lblUpdateType.Text = "WelleVel"
-            Case Rules.Options.UpdateType.WelleVelserver
+            Case Rules.Options.UpdateType.Server
                 Me.lblUpdateType.BackColor = Color.Navy
                 Me.lblUpdateType.Text = "WelleVel Server"
-            Case Rules.Options.UpdateType.Full
+            Case Rules.Options.UpdateType.Both
                 Me.lblUpdateType.BackColor = Color.Goldenrod
                 Me.lblUpdateType.Text = "COMPLETA"
         End Select
