@@ -467,7 +467,7 @@ Partial Public Class CheckUpdate
         pbAction.Maximum = FileLenght
         Dim HTTP As New xPlanToolkit.Net.HTTP
         AddHandler HTTP.Read, AddressOf Download_Read
-        Dim Ms As System.IO.MemoryStream = HTTP.HTTP_DownloadFile("http://updates.example/page/_utility/action.aspx?" & _
+        Dim Ms As System.IO.MemoryStream = HTTP.HTTP_DownloadFile(My.Settings.UpdateServerUrl & "page/_utility/action.aspx?" & _
                                                                   "type=LIBRARYVERSION" & _
                                                                   "&IdLibraryVersion=" & IdLibraryVersion & _
                                                                   "&usr=" & Rules.Options.Username)

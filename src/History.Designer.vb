@@ -74,7 +74,21 @@ Partial Class History
         Me.ColumnHeader2.Text = "Gruppo"
         Me.ColumnHeader2.Width = 120
         '
-        'Profile
+        'ColumnHeader3
+        '
+        Me.ColumnHeader3.Text = "Azione"
+        Me.ColumnHeader3.Width = 150
+        '
+        'ColumnHeader4
+        '
+        Me.ColumnHeader4.Text = "Descrizione"
+        Me.ColumnHeader4.Width = 220
+        '
+        'imgList
+        '
+        Me.imgList.ColorDepth = System.Windows.Forms.ColorDepth.Depth32Bit
+        '
+        'History
         '
         Me.AutoScaleDimensions = New System.Drawing.SizeF(6.0!, 13.0!)
         Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.Font

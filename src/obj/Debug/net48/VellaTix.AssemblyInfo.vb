@@ -15,7 +15,7 @@ Imports System.Reflection
 <Assembly: System.Reflection.AssemblyCompanyAttribute("VellaTix"),  _
  Assembly: System.Reflection.AssemblyConfigurationAttribute("Debug"),  _
  Assembly: System.Reflection.AssemblyFileVersionAttribute("1.0.0.0"),  _
- Assembly: System.Reflection.AssemblyInformationalVersionAttribute("1.0.0.0+66bf78c920584b1be805e8739414929b8c8b24cb"),  _
+ Assembly: System.Reflection.AssemblyInformationalVersionAttribute("1.0.0.0"),  _
  Assembly: System.Reflection.AssemblyProductAttribute("WelleVel Update"),  _
  Assembly: System.Reflection.AssemblyTitleAttribute("VellaTix"),  _
  Assembly: System.Reflection.AssemblyVersionAttribute("1.0.0.0")> 
