@@ -1,0 +1,98 @@
+Imports System.Data.Common
+Imports Microsoft.Win32
+Imports VellaTix.Rules
+
+''' <summary>The updates page against the update server stand-in and the sample installation.</summary>
+Public Class UpdateTests
+
+    Private Shared Function Names(ByVal page As VellaTix.CheckUpdate) As String()
+        Return page.lvLibrary.Items.Cast(Of ListViewItem)().Select(Function(item) item.SubItems(1).Text & " " & item.SubItems(4).Text & " " & item.SubItems(5).Text).OrderBy(Function(name) name).ToArray()
+    End Function
+
+    Private Shared Function CheckNow(ByVal form As VellaTix.frmMain) As VellaTix.CheckUpdate
+        Click(form.btnCheck)
+        Dim page As VellaTix.CheckUpdate = ShownPage(Of VellaTix.CheckUpdate)(form)
+        Click(page.btnCheck)
+        Pump(Function() page.btnCheck.Enabled)
+        Return page
+    End Function
+
+    <Fact>
+    Public Sub CheckWithoutCredentialsOpensTheSettingsPageAndAsksForThem()
+        InstallSample()
+        Using boxes As New MessageBoxes()
+            Dim form As VellaTix.frmMain = StartProgram()
+            Click(form.btnCheck)
+            Click(ShownPage(Of VellaTix.CheckUpdate)(form).btnCheck)
+            ShownPage(Of VellaTix.Options)(form)
+            Assert.Equal({"Errore...: Impostare le credenziali del profilo."}, boxes.Seen)
+            form.Close()
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub CheckListsTheUpdatesOfThisInstallationAndSelectsAllOrNone()
+        InstallSample()
+        Rules.Options.Username = "MROSSI"
+        Rules.Options.Password = "segreta"
+        Using boxes As New MessageBoxes()
+            Dim form As VellaTix.frmMain = StartProgram()
+            Dim page As VellaTix.CheckUpdate = CheckNow(form)
+            Assert.Equal({"Anagrafica 1.1.0.0 DLL", "Archivio 1.1.0.0 DB Archivio", "Fattura 1.1.0.0 RPT", "Magazzino 1.0.0.0 DLL",
+                          "Tabelle 1.1.0.0 DB Common", "WelleVel 2.1.0.0 EXE", "WelleVel_SDK 2.1.0.0 SDK"}, Names(page))
+            Assert.Equal(4 + 7, page.imgList.Images.Count)
+
+            Click(page.btnDeselectAll)
+            Assert.Empty(page.lvLibrary.CheckedItems)
+            Click(page.btnSelectAll)
+            Assert.Equal(7, page.lvLibrary.CheckedItems.Count)
+            Assert.Equal({"Rchiesta aggiornamenti...: Verificare la disponibilità di nuovi aggiornamenti?"}, boxes.Seen)
+            form.Close()
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub InstallMakesARecoveryPointInstallsEachUpdateByItsTypeAndANewCheckNoLongerListsThem()
+        InstallSample()
+        Rules.Options.Username = "MROSSI"
+        Rules.Options.Password = "segreta"
+        Dim served As String = Path.Combine(RepositoryRoot, "stubs", "UpdateServer", "files")
+        Using boxes As New MessageBoxes()
+            Dim form As VellaTix.frmMain = StartProgram()
+            Dim page As VellaTix.CheckUpdate = CheckNow(form)
+            Click(page.btnDone)
+            Pump(Function() Names(page).Length = 3)
+            Assert.Equal({"Fattura 1.1.0.0 RPT", "WelleVel 2.1.0.0 EXE", "WelleVel_SDK 2.1.0.0 SDK"}, Names(page))
+            form.Close()
+        End Using
+
+        Assert.Single(Directory.GetDirectories(Path.Combine(ProgramFolder, "Recovery")))
+        Dim client As String = Path.Combine(SampleFolder, "WelleVel")
+        Dim server As String = Path.Combine(SampleFolder, "Server")
+        For Each installed As String() In {({"Anagrafica.dll", client, "Library"}), ({"Magazzino.dll", client, "Library", "Anagrafica"}),
+                                           ({"WelleVel.exe", client}), ({"WelleVel_SDK.dll", client}), ({"Fattura.rpt", server, "Report", "Fattura"}),
+                                           ({"Archivio.mdb", server, "Empty"}), ({"Archivio.mdb", server, "Data", "Azienda1"})}
+            Dim target As String = Path.Combine(Path.Combine(installed.Skip(1).ToArray()), installed(0))
+            Assert.Equal(File.ReadAllBytes(Path.Combine(served, installed(0))).Length, New FileInfo(target).Length)
+        Next
+        Dim magazzino As RegistryKey = Registry.LocalMachine.OpenSubKey("SOFTWARE\x-PLAN\WelleVel\Library\Anagrafica\Magazzino")
+        Assert.Equal({"Magazzino e ordini", "1.0.0.0", "MAG-01"}, {magazzino.GetValue("Description"), magazzino.GetValue("Version"), magazzino.GetValue("License")})
+        Assert.Equal("1.1.0.0", Registry.LocalMachine.OpenSubKey("SOFTWARE\x-PLAN\WelleVel\Library\Anagrafica").GetValue("Version"))
+
+        ' The archive that already existed was brought up by the SQL commands and its version set.
+        Using archive As DbConnection = DataAccess.Open(DataAccess.CommentionType.Archive, "Archivio.mdb", "Azienda2"), command As DbCommand = archive.CreateCommand()
+            command.CommandText = "SELECT count(Email) FROM Clienti"
+            Assert.Equal(0L, command.ExecuteScalar())
+        End Using
+        Assert.Equal("1.1.0.0", DB.VersionString(DataAccess.CommentionType.Common, "Tabelle.mdb"))
+        Using setting As DbConnection = DataAccess.Open(DataAccess.CommentionType.Setting, ""), command As DbCommand = setting.CreateCommand()
+            command.CommandText = "SELECT EntityName FROM AdminPermission"
+            Assert.Equal("Magazzino", command.ExecuteScalar())
+        End Using
+        Using common As DbConnection = DataAccess.Open(DataAccess.CommentionType.Common, "Tabelle.mdb"), command As DbCommand = common.CreateCommand()
+            command.CommandText = "SELECT Codice FROM Pagamenti"
+            Assert.Equal("RD", command.ExecuteScalar())
+        End Using
+    End Sub
+
+End Class
