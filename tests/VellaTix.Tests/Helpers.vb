@@ -41,6 +41,12 @@ Public Module Helpers
         If Directory.Exists(Path.Combine(ProgramFolder, "Recovery")) Then Directory.Delete(Path.Combine(ProgramFolder, "Recovery"), True)
     End Sub
 
+    ''' <summary>Saves the credentials of the update server's sample user, as the settings page does.</summary>
+    Public Sub SaveSampleCredentials()
+        VellaTix.Rules.Options.Username = "MROSSI"
+        VellaTix.Rules.Options.Password = "segreta"
+    End Sub
+
     ''' <summary>Opens the main window as the program does and waits for its start-up checks.</summary>
     Public Function StartProgram() As VellaTix.frmMain
         Dim form As New VellaTix.frmMain()

@@ -19,4 +19,37 @@ Public Class StartTests
         End Using
     End Sub
 
+    <Fact>
+    Public Sub AnOlderOrNewerProgramOffersTheDownloadPageAndCloses()
+        InstallSample()
+        Dim catalogue As String = Path.Combine(RepositoryRoot, "stubs", "UpdateServer", "catalogue.xml")
+        Dim served As String = File.ReadAllText(catalogue)
+        File.WriteAllText(catalogue, served.Replace("<VellaTix>1.0.0.0</VellaTix>", "<VellaTix>1.0.0.1</VellaTix>"))
+        Try
+            Using boxes As New MessageBoxes(DialogResult.No)
+                Dim form As VellaTix.frmMain = StartProgram()
+                Assert.True(form.IsDisposed)
+                Assert.Equal({"Controllo aggiornamento.: WelleVel Update non risulta essere aggiornato." & vbNewLine &
+                              "E' necessario scaricare l'ultima versione dal sito." & vbNewLine & vbNewLine & "Connettersi adesso?"}, boxes.Seen)
+            End Using
+        Finally
+            File.WriteAllText(catalogue, served)
+        End Try
+    End Sub
+
+    <Fact>
+    Public Sub CheckOnStartListsTheUpdatesWithoutAsking()
+        InstallSample()
+        SaveSampleCredentials()
+        VellaTix.Rules.Options.CheckOnLoad = True
+        Using boxes As New MessageBoxes()
+            Dim form As VellaTix.frmMain = StartProgram()
+            Dim page As VellaTix.CheckUpdate = ShownPage(Of VellaTix.CheckUpdate)(form)
+            Pump(Function() page.btnCheck.Enabled)
+            Assert.Equal(7, page.lvLibrary.Items.Count)
+            Assert.Empty(boxes.Seen)
+            form.Close()
+        End Using
+    End Sub
+
 End Class

@@ -33,8 +33,7 @@ Public Class UpdateTests
     <Fact>
     Public Sub CheckListsTheUpdatesOfThisInstallationAndSelectsAllOrNone()
         InstallSample()
-        Rules.Options.Username = "MROSSI"
-        Rules.Options.Password = "segreta"
+        SaveSampleCredentials()
         Using boxes As New MessageBoxes()
             Dim form As VellaTix.frmMain = StartProgram()
             Dim page As VellaTix.CheckUpdate = CheckNow(form)
@@ -54,8 +53,7 @@ Public Class UpdateTests
     <Fact>
     Public Sub InstallMakesARecoveryPointInstallsEachUpdateByItsTypeAndANewCheckNoLongerListsThem()
         InstallSample()
-        Rules.Options.Username = "MROSSI"
-        Rules.Options.Password = "segreta"
+        SaveSampleCredentials()
         Dim served As String = Path.Combine(RepositoryRoot, "stubs", "UpdateServer", "files")
         Using boxes As New MessageBoxes()
             Dim form As VellaTix.frmMain = StartProgram()

@@ -15,7 +15,7 @@ Imports System.Reflection
 <Assembly: System.Reflection.AssemblyCompanyAttribute("xPlanToolkit"),  _
  Assembly: System.Reflection.AssemblyConfigurationAttribute("Debug"),  _
  Assembly: System.Reflection.AssemblyFileVersionAttribute("1.0.0.0"),  _
- Assembly: System.Reflection.AssemblyInformationalVersionAttribute("1.0.0+980e9a54da4450da8d085c54b1304f4d57f03300"),  _
+ Assembly: System.Reflection.AssemblyInformationalVersionAttribute("1.0.0+aa9a2c82c32bf4615018b4baff61b385af6d4054"),  _
  Assembly: System.Reflection.AssemblyProductAttribute("xPlanToolkit"),  _
  Assembly: System.Reflection.AssemblyTitleAttribute("xPlanToolkit"),  _
  Assembly: System.Reflection.AssemblyVersionAttribute("1.0.0.0")> 
