@@ -51,7 +51,7 @@ Namespace Windows.Form
 
         Public Property BackColor_OnEnter As Color = SystemColors.Window
         Public Property BackColor_OnLeave As Color = SystemColors.Window
-        ''' <summary>Colour and text of the hint drawn while the box is empty.</summary>
+        ''' <summary>Colour and text of a hint for an empty box; the program sets no hint, so none is drawn.</summary>
         Public Property ForeColorOnEmpty As Color = Color.Gainsboro
         Public Property TextOnEmpty As String = String.Empty
 

@@ -15,7 +15,7 @@ Imports System.Reflection
 <Assembly: System.Reflection.AssemblyCompanyAttribute("xPlanToolkit"),  _
  Assembly: System.Reflection.AssemblyConfigurationAttribute("Debug"),  _
  Assembly: System.Reflection.AssemblyFileVersionAttribute("1.0.0.0"),  _
- Assembly: System.Reflection.AssemblyInformationalVersionAttribute("1.0.0+aa9a2c82c32bf4615018b4baff61b385af6d4054"),  _
+ Assembly: System.Reflection.AssemblyInformationalVersionAttribute("1.0.0+d915311ec716802892b66b9212d38baeb578f5eb"),  _
  Assembly: System.Reflection.AssemblyProductAttribute("xPlanToolkit"),  _
  Assembly: System.Reflection.AssemblyTitleAttribute("xPlanToolkit"),  _
  Assembly: System.Reflection.AssemblyVersionAttribute("1.0.0.0")> 
