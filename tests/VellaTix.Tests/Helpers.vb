@@ -86,18 +86,18 @@ Public Module Helpers
     End Function
 
     ''' <summary>
-    ''' While alive, answers every message box that the program shows, and keeps its caption and
-    ''' text as "caption: text".
+    ''' While alive, answers the message boxes that the program shows in turn with the answers given
+    ''' (the last one for all that follow), and keeps their caption and text as "caption: text".
     ''' </summary>
     Public Class MessageBoxes
         Implements IDisposable
 
         Public ReadOnly Seen As New List(Of String)
-        Private ReadOnly m_Answer As DialogResult
+        Private ReadOnly m_Answers As DialogResult()
         Private WithEvents m_Timer As New Timer With {.Interval = 50}
 
-        Public Sub New(Optional ByVal answer As DialogResult = DialogResult.Yes)
-            m_Answer = answer
+        Public Sub New(ByVal ParamArray answers As DialogResult())
+            m_Answers = If(answers.Length > 0, answers, {DialogResult.Yes})
             m_Timer.Start()
         End Sub
 
@@ -106,7 +106,7 @@ Public Module Helpers
                 If box.GetType().Name = "MessageBoxForm" AndAlso box.Visible AndAlso box.DialogResult = DialogResult.None Then
                     Dim text As String = box.GetType().GetField("msgbox_text", BindingFlags.Instance Or BindingFlags.NonPublic).GetValue(box)
                     Seen.Add(box.Text & ": " & text)
-                    box.DialogResult = m_Answer
+                    box.DialogResult = m_Answers(Math.Min(Seen.Count, m_Answers.Length) - 1)
                 End If
             Next
         End Sub

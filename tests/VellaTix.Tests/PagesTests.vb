@@ -31,6 +31,8 @@ Public Class PagesTests
             Dim form As VellaTix.frmMain = StartProgram()
             Click(form.btnRecoveryPoint)
             Dim page As VellaTix.RecoveryPoint = ShownPage(Of VellaTix.RecoveryPoint)(form)
+            page.btnRecovery.PerformClick()
+            Assert.Equal({"Errore...: Selezionare un punto di ripristino."}, boxes.Seen)
             Click(page.btnCreate)
             Assert.Single(page.lvLog.Items)
             Assert.Equal({"Entità", "Archivi"}, page.lv.Groups.Cast(Of ListViewGroup)().Select(Function(group) group.Header))
@@ -49,7 +51,7 @@ Public Class PagesTests
             Pump()
             Assert.Empty(page.lvLog.Items)
             Assert.Empty(Directory.GetDirectories(Path.Combine(ProgramFolder, "Recovery")))
-            Assert.Equal(3, boxes.Seen.Count)
+            Assert.Equal(4, boxes.Seen.Count)
             form.Close()
         End Using
     End Sub

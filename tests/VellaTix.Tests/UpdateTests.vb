@@ -31,6 +31,19 @@ Public Class UpdateTests
     End Sub
 
     <Fact>
+    Public Sub CheckWithCredentialsThatTheServerDoesNotKnowFindsNoUpdates()
+        InstallSample()
+        VellaTix.Rules.Options.Username = "MROSSI"
+        VellaTix.Rules.Options.Password = "sbagliata"
+        Using boxes As New MessageBoxes()
+            Dim form As VellaTix.frmMain = StartProgram()
+            Assert.Empty(Names(CheckNow(form)))
+            Assert.Equal("Aggiornamenti...: Non sono presenti aggiornamenti.", boxes.Seen.Last())
+            form.Close()
+        End Using
+    End Sub
+
+    <Fact>
     Public Sub CheckListsTheUpdatesOfThisInstallationAndSelectsAllOrNone()
         InstallSample()
         SaveSampleCredentials()
@@ -90,6 +103,23 @@ Public Class UpdateTests
         Using common As DbConnection = DataAccess.Open(DataAccess.CommentionType.Common, "Tabelle.mdb"), command As DbCommand = common.CreateCommand()
             command.CommandText = "SELECT Codice FROM Pagamenti"
             Assert.Equal("RD", command.ExecuteScalar())
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub AnUpdateThatFailsIsMarkedAndTheOthersAreStillInstalled()
+        InstallSample()
+        SaveSampleCredentials()
+        File.WriteAllText(Path.Combine(SampleFolder, "Server", "Data", "Azienda1", "Archivio.mdb"), "not a database")
+        Using boxes As New MessageBoxes(DialogResult.Yes, DialogResult.Yes, DialogResult.No)
+            Dim form As VellaTix.frmMain = StartProgram()
+            Dim page As VellaTix.CheckUpdate = CheckNow(form)
+            Click(page.btnDone)
+            Dim failed As ListViewItem() = page.lvLibrary.Items.Cast(Of ListViewItem)().Where(Function(item) item.ImageIndex <> 2).ToArray()
+            Assert.Equal({"Archivio"}, failed.Select(Function(item) item.SubItems(1).Text))
+            Assert.Equal(3, failed(0).ImageIndex)
+            Assert.NotEmpty(failed(0).ToolTipText)
+            form.Close()
         End Using
     End Sub
 
