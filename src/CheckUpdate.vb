@@ -92,13 +92,13 @@ Partial Public Class CheckUpdate
     Public Function CheckStart() As Q_LibraryVersionDataTable
         Dim retDT As New Q_LibraryVersionDataTable
         Try
-            lblAction.Text = "Generazione elenco entità installate, attendere..."
+            lblActionText("Generazione elenco entità installate, attendere...")
             Dim DT_LV As LibraryVersionDataTable = GetEntityCurrent()
             pbValue(0)
             pbStyle(ProgressBarStyle.Marquee)
             DoEvents()
 
-            lblAction.Text = "Invio richiesta elenco aggiornamenti..."
+            lblActionText("Invio richiesta elenco aggiornamenti...")
             DoEvents()
             retDT = My.WebServices.WS_EntityUpdate.Check(Rules.Options.Username, Rules.Options.Password, DT_LV)
         Catch ex As Exception
@@ -213,6 +213,19 @@ Partial Public Class CheckUpdate
             frm.pnlButton.Enabled = True
             frm.Cursor = Cursors.Default
             btnCheck.Enabled = True
+        End If
+    End Sub
+#End Region
+
+#Region "lblAction"
+    ' CheckStart runs on a worker thread: its status text is set on the UI thread, as the progress bar is.
+    Public Delegate Sub lblActionTextCallback(ByVal text As String)
+    Private Sub lblActionText(ByVal text As String)
+        If Me.StatusStrip1.InvokeRequired Then
+            Dim d As New lblActionTextCallback(AddressOf lblActionText)
+            Me.Invoke(d, New Object() {text})
+        Else
+            lblAction.Text = text
         End If
     End Sub
 #End Region

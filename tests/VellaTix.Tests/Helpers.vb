@@ -69,15 +69,22 @@ Public Module Helpers
         target.GetType().GetMethod(method, BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(target, New Object() {argument})
     End Sub
 
-    ''' <summary>Handles pending window messages until the condition holds (at most a minute).</summary>
+    ''' <summary>
+    ''' Handles window messages until the condition holds (at most a minute), then for a fifth of a
+    ''' second more, so that what the program's worker threads still hand to the window is done.
+    ''' </summary>
     Public Sub Pump(Optional ByVal condition As Func(Of Boolean) = Nothing)
         Dim deadline As Date = Now.AddMinutes(1)
         Do
             Application.DoEvents()
             Threading.Thread.Sleep(20)
-            Application.DoEvents()
             If Now > deadline Then Throw New TimeoutException("The program did not get there in a minute.")
         Loop Until condition Is Nothing OrElse condition()
+        Dim settled As Date = Now.AddMilliseconds(200)
+        Do
+            Application.DoEvents()
+            Threading.Thread.Sleep(20)
+        Loop Until Now > settled
     End Sub
 
     ''' <summary>The page that the main window shows now.</summary>
