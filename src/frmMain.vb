@@ -52,6 +52,7 @@ Public Class frmMain
                     End If
                     'Close form
                     Me.Dispose()
+                    Exit Sub
                 End If
             End If
             'Check per update

@@ -22,6 +22,8 @@ Public Class StartTests
     <Fact>
     Public Sub AnOlderOrNewerProgramOffersTheDownloadPageAndCloses()
         InstallSample()
+        SaveSampleCredentials()
+        VellaTix.Rules.Options.CheckOnLoad = True
         Dim catalogue As String = Path.Combine(RepositoryRoot, "stubs", "UpdateServer", "catalogue.xml")
         Dim served As String = File.ReadAllText(catalogue)
         File.WriteAllText(catalogue, served.Replace("<VellaTix>1.0.0.0</VellaTix>", "<VellaTix>1.0.0.1</VellaTix>"))
