@@ -92,6 +92,15 @@ Public Module Helpers
         Return form.pnlBody.Controls.OfType(Of T)().Single()
     End Function
 
+    ''' <summary>Opens the updates page, asks for the updates and waits for the list.</summary>
+    Public Function CheckNow(ByVal form As VellaTix.frmMain) As VellaTix.CheckUpdate
+        Click(form.btnCheck)
+        Dim page As VellaTix.CheckUpdate = ShownPage(Of VellaTix.CheckUpdate)(form)
+        Click(page.btnCheck)
+        Pump(Function() page.btnCheck.Enabled)
+        Return page
+    End Function
+
     ''' <summary>
     ''' While alive, answers the message boxes that the program shows in turn with the answers given
     ''' (the last one for all that follow), and keeps their caption and text as "caption: text".

@@ -78,10 +78,7 @@ Public Class PagesTests
         log.InsertLog("Anagrafica", "Installazione DLL", "Anagrafica clienti", Nothing, Now.AddDays(-1))
         Using boxes As New MessageBoxes()
             Dim form As VellaTix.frmMain = StartProgram()
-            Click(form.btnCheck)
-            Dim check As VellaTix.CheckUpdate = ShownPage(Of VellaTix.CheckUpdate)(form)
-            Click(check.btnCheck)
-            Pump(Function() check.btnCheck.Enabled)
+            CheckNow(form)
 
             Click(form.btnHistory)
             Dim list As ListView = ShownPage(Of VellaTix.History)(form).lvHistory

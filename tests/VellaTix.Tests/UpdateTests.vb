@@ -9,14 +9,6 @@ Public Class UpdateTests
         Return page.lvLibrary.Items.Cast(Of ListViewItem)().Select(Function(item) item.SubItems(1).Text & " " & item.SubItems(4).Text & " " & item.SubItems(5).Text).OrderBy(Function(name) name).ToArray()
     End Function
 
-    Private Shared Function CheckNow(ByVal form As VellaTix.frmMain) As VellaTix.CheckUpdate
-        Click(form.btnCheck)
-        Dim page As VellaTix.CheckUpdate = ShownPage(Of VellaTix.CheckUpdate)(form)
-        Click(page.btnCheck)
-        Pump(Function() page.btnCheck.Enabled)
-        Return page
-    End Function
-
     <Fact>
     Public Sub CheckWithoutCredentialsOpensTheSettingsPageAndAsksForThem()
         InstallSample()
