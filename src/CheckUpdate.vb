@@ -103,7 +103,8 @@ Partial Public Class CheckUpdate
             retDT = My.WebServices.WS_EntityUpdate.Check(Rules.Options.Username, Rules.Options.Password, DT_LV)
         Catch ex As Exception
             EventLog1.WriteEntry("Aggiornamenti: " & ex.Message, EventLogEntryType.Error)
-            CheckUpdateForm(New Q_LibraryVersionDataTable)
+            pbStyle(ProgressBarStyle.Blocks)
+            Throw
         End Try
 
         Return retDT
@@ -114,7 +115,8 @@ Partial Public Class CheckUpdate
             Dim DT_LV As Q_LibraryVersionDataTable = del.EndInvoke(ar)
             CheckUpdateForm(DT_LV)
         Catch ex As Exception
-            MessageBox.Dialog.Show(ex)
+            ' Shown on the UI thread: CheckEnd runs on the check's worker thread.
+            Me.Invoke(New Action(Sub() MessageBox.Dialog.Show(ex)))
         Finally
             CheckFinally()
         End Try
@@ -401,6 +403,7 @@ Partial Public Class CheckUpdate
 #Region "Add UpDate"
     Private Sub btnDone_LinkClicked(ByVal sender As System.Object, ByVal e As System.Windows.Forms.LinkLabelLinkClickedEventArgs) Handles btnDone.LinkClicked
         Dim frm As frmMain = ParentForm
+        Dim recheck As Boolean = False
         Try
             Dim result As DialogResult = MessageBox.Dialog.Show("Procedere con il download e l'installazione degli aggiornamenti?" & vbNewLine & vbNewLine & _
                                                         "Non spegnere il PC durante la fase di installazione.", _
@@ -454,7 +457,7 @@ Partial Public Class CheckUpdate
                     End If
                 Next
 
-                Check()
+                recheck = True
             End If
         Catch ex As Exception
             MessageBox.Dialog.Show(ex)
@@ -471,6 +474,8 @@ Partial Public Class CheckUpdate
 
             pbAction.Visible = False
         End Try
+        ' The new check starts after the page is given back, so that it keeps it disabled until it ends.
+        If recheck Then Check()
     End Sub
 #End Region
 
@@ -519,10 +524,10 @@ Partial Public Class CheckUpdate
 
                 Dim load As Boolean = False
                 load = Not File.Exists(Path.Combine(DIinstall.FullName, item.FileName))
-                Dim fs As FileStream = File.OpenWrite(Path.Combine(DIinstall.FullName, item.FileName))
-                ms.WriteTo(fs)
-                fs.Flush()
-                fs.Close()
+                Using fs As FileStream = File.Create(Path.Combine(DIinstall.FullName, item.FileName))
+                    ms.WriteTo(fs)
+                    fs.Flush()
+                End Using
                 m_Logs.InsertLog(item.EntityName, "Installazione DLL", item.EntityDescription, BitmapToBytes(imgList.Images(item.ImageIndex), Drawing.Imaging.ImageFormat.Png), Now)
 
                 Rules.Common.Register(item.EntityName, item.EntityNameParent, item.EntityDescription, item.VersionString, item.Code)
@@ -537,17 +542,17 @@ Partial Public Class CheckUpdate
                 End If
             Case 3 'EXE
                 Dim DIinstall As New DirectoryInfo(Rules.Options.WelleVel_DirectoryPath)
-                Dim fs As FileStream = File.OpenWrite(Path.Combine(DIinstall.FullName, item.FileName))
-                ms.WriteTo(fs)
-                fs.Flush()
-                fs.Close()
+                Using fs As FileStream = File.Create(Path.Combine(DIinstall.FullName, item.FileName))
+                    ms.WriteTo(fs)
+                    fs.Flush()
+                End Using
                 m_Logs.InsertLog(item.EntityName, "Installazione EXE", item.EntityDescription, BitmapToBytes(imgList.Images(item.ImageIndex), Drawing.Imaging.ImageFormat.Png), Now)
             Case 4 'SDK
                 Dim DIinstall As New DirectoryInfo(Rules.Options.WelleVel_DirectoryPath)
-                Dim fs As FileStream = File.OpenWrite(Path.Combine(DIinstall.FullName, item.FileName))
-                ms.WriteTo(fs)
-                fs.Flush()
-                fs.Close()
+                Using fs As FileStream = File.Create(Path.Combine(DIinstall.FullName, item.FileName))
+                    ms.WriteTo(fs)
+                    fs.Flush()
+                End Using
                 m_Logs.InsertLog(item.EntityName, "Installazione SDK", item.EntityDescription, BitmapToBytes(imgList.Images(item.ImageIndex), Drawing.Imaging.ImageFormat.Png), Now)
         End Select
     End Sub
@@ -559,7 +564,7 @@ Partial Public Class CheckUpdate
 
         Select Case item.IdType
             Case 1 'DB Archivio
-                Dim fsdb As FileStream = File.OpenWrite(Path.Combine(DIemptyPath.FullName, item.FileName))
+                Dim fsdb As FileStream = File.Create(Path.Combine(DIemptyPath.FullName, item.FileName))
                 ms.WriteTo(fsdb)
                 fsdb.Flush()
                 fsdb.Close()
@@ -596,13 +601,13 @@ Partial Public Class CheckUpdate
                 If item.EntityNameParent = String.Empty Then
                     DIinstall = New DirectoryInfo(Path.Combine(Path.Combine(Rules.Options.ServerPath, "Report"), item.EntityName))
                 Else
-                    DIinstall = New DirectoryInfo(Path.Combine(Path.Combine(Path.Combine(Rules.Options.ServerPath, "Report"), item.EntityNameParent), item.EntityNameParent))
-                    If Not DIinstall.Exists Then DIinstall.Create()
+                    DIinstall = New DirectoryInfo(Path.Combine(Path.Combine(Path.Combine(Rules.Options.ServerPath, "Report"), item.EntityNameParent), item.EntityName))
                 End If
-                Dim fs As FileStream = File.OpenWrite(Path.Combine(DIinstall.FullName, item.FileName))
-                ms.WriteTo(fs)
-                fs.Flush()
-                fs.Close()
+                If Not DIinstall.Exists Then DIinstall.Create()
+                Using fs As FileStream = File.Create(Path.Combine(DIinstall.FullName, item.FileName))
+                    ms.WriteTo(fs)
+                    fs.Flush()
+                End Using
                 m_Logs.InsertLog(item.EntityName, "Installazione Report", item.EntityDescription, BitmapToBytes(imgList.Images(item.ImageIndex), Drawing.Imaging.ImageFormat.Png), Now)
         End Select
 
@@ -615,12 +620,18 @@ Partial Public Class CheckUpdate
 
         If DTcmd.Rows.Count > 0 Then
             Dim cmdCon As New Rules.DataAccess.CommandConnection(type, item.FileName, ArchiveName)
-            For Each row As LibraryVersionSQLRow In DTcmd
-                Rules.DataAccess.cmdCommand(row.SQLCommand, cmdCon)
-                m_Logs.InsertLog(item.EntityName, "Aggiornamento DB " & ArchiveName, row.SQLCommand, BitmapToBytes(imgList.Images(item.ImageIndex), Drawing.Imaging.ImageFormat.Png), Now)
-            Next
-            cmdCon.Transaction.Commit()
-            cmdCon.Connection.Close()
+            Try
+                For Each row As LibraryVersionSQLRow In DTcmd
+                    Rules.DataAccess.cmdCommand(row.SQLCommand, cmdCon)
+                    m_Logs.InsertLog(item.EntityName, "Aggiornamento DB " & ArchiveName, row.SQLCommand, BitmapToBytes(imgList.Images(item.ImageIndex), Drawing.Imaging.ImageFormat.Png), Now)
+                Next
+                cmdCon.Transaction.Commit()
+            Catch
+                cmdCon.Transaction.Rollback()
+                Throw
+            Finally
+                cmdCon.Connection.Close()
+            End Try
         End If
     End Sub
 #End Region
@@ -632,13 +643,19 @@ Partial Public Class CheckUpdate
 
         Dim vers As Version = Rules.Common.VersionStringToVersion(item.VersionString)
 
-        Rules.DB.SetSetting("VersionMajor", vers.Major, cmdCon)
-        Rules.DB.SetSetting("VersionMinor", vers.Minor, cmdCon)
-        Rules.DB.SetSetting("VersionBuild", vers.Build, cmdCon)
-        Rules.DB.SetSetting("VersionRevision", vers.Revision, cmdCon)
+        Try
+            Rules.DB.SetSetting("VersionMajor", vers.Major, cmdCon)
+            Rules.DB.SetSetting("VersionMinor", vers.Minor, cmdCon)
+            Rules.DB.SetSetting("VersionBuild", vers.Build, cmdCon)
+            Rules.DB.SetSetting("VersionRevision", vers.Revision, cmdCon)
 
-        cmdCon.Transaction.Commit()
-        cmdCon.Connection.Close()
+            cmdCon.Transaction.Commit()
+        Catch
+            cmdCon.Transaction.Rollback()
+            Throw
+        Finally
+            cmdCon.Connection.Close()
+        End Try
 
         m_Logs.InsertLog(item.EntityName, "Aggiornamento versione DB " & ArchiveName, item.EntityDescription, BitmapToBytes(imgList.Images(item.ImageIndex), Drawing.Imaging.ImageFormat.Png), Now)
     End Sub

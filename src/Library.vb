@@ -19,7 +19,7 @@ Public Class Library
     End Sub
 
     Private Sub lvLibrary_Fill()
-        ' Any exception ends the fill silently; rows added before it stay in the list.
+        ' Any exception ends the fill and is shown; rows added before it stay in the list.
         Try
 
             lvLibrary.Items.Clear()
@@ -83,7 +83,7 @@ Public Class Library
             End If
 
         Catch ex As Exception
-
+            xPlanToolkit.Windows.Form.MessageBox.Dialog.Show(ex)
         Finally
             lvLibrary.EndUpdate()
         End Try

@@ -60,9 +60,9 @@ Public Class frmMain
                 ' With no update level the automatic check is skipped, matching the disabled
                 ' buttons set in the constructor.
                 If Rules.Options.Update <> Rules.Options.UpdateType.None Then
-                    ' Clearing also removes the start screen labels and logo, which are children
+                    ' Clearing also removes and disposes the start screen labels and logo, which are children
                     ' of pnlBody and are not put back by any page.
-                    pnlBody.Controls.Clear()
+                    ClearBody()
                     Dim userControlInstance As CheckUpdate = New CheckUpdate()
                     userControlInstance.Dock = DockStyle.Fill
                     pnlBody.Controls.Add(userControlInstance)
@@ -83,10 +83,19 @@ Public Class frmMain
 
 #Region "Form link buttons"
 
+    ''' <summary>Empties pnlBody for a new page, disposing what it showed.</summary>
+    Private Sub ClearBody()
+        Dim shown(pnlBody.Controls.Count - 1) As Control
+        pnlBody.Controls.CopyTo(shown, 0)
+        pnlBody.Controls.Clear()
+        For Each control As Control In shown
+            control.Dispose()
+        Next
+    End Sub
 
     Private Sub btnProfile_LinkClicked(ByVal sender As System.Object, ByVal e As System.Windows.Forms.LinkLabelLinkClickedEventArgs) Handles btnProfile.LinkClicked
         Try
-            pnlBody.Controls.Clear()
+            ClearBody()
             Dim Instance As Profile = New Profile()
             Instance.Dock = DockStyle.Fill
             pnlBody.Controls.Add(Instance)
@@ -97,7 +106,7 @@ Public Class frmMain
 
     Public Sub btnOptions_LinkClicked(ByVal sender As System.Object, ByVal e As System.Windows.Forms.LinkLabelLinkClickedEventArgs) Handles btnOptions.LinkClicked
         Try
-            pnlBody.Controls.Clear()
+            ClearBody()
             Dim Instance As Options = New Options()
             Instance.Dock = DockStyle.Fill
             pnlBody.Controls.Add(Instance)
@@ -109,7 +118,7 @@ Public Class frmMain
 
     Private Sub btnEntity_LinkClicked(ByVal sender As Object, ByVal e As System.Windows.Forms.LinkLabelLinkClickedEventArgs) Handles btnEntity.LinkClicked
         Try
-            pnlBody.Controls.Clear()
+            ClearBody()
             ' The wait cursor covers only the construction of the page, and Finally restores it
             ' even when construction throws.
             Me.Cursor = Cursors.WaitCursor
@@ -125,7 +134,7 @@ Public Class frmMain
 
     Private Sub btnCheck_LinkClicked(ByVal sender As Object, ByVal e As System.Windows.Forms.LinkLabelLinkClickedEventArgs) Handles btnCheck.LinkClicked
         Try
-            pnlBody.Controls.Clear()
+            ClearBody()
             Dim Instance As CheckUpdate = New CheckUpdate()
             Instance.Dock = DockStyle.Fill
             pnlBody.Controls.Add(Instance)
@@ -136,7 +145,7 @@ Public Class frmMain
 
     Private Sub btnHistory_LinkClicked(ByVal sender As System.Object, ByVal e As System.Windows.Forms.LinkLabelLinkClickedEventArgs) Handles btnHistory.LinkClicked
         Try
-            pnlBody.Controls.Clear()
+            ClearBody()
             Dim Instance As History = New History()
             Instance.Dock = DockStyle.Fill
             pnlBody.Controls.Add(Instance)
@@ -147,7 +156,7 @@ Public Class frmMain
 
     Private Sub btnRecoveryPoint_LinkClicked(ByVal sender As System.Object, ByVal e As System.Windows.Forms.LinkLabelLinkClickedEventArgs) Handles btnRecoveryPoint.LinkClicked
         Try
-            pnlBody.Controls.Clear()
+            ClearBody()
             Dim Instance As RecoveryPoint = New RecoveryPoint()
             Instance.Dock = DockStyle.Fill
             pnlBody.Controls.Add(Instance)

@@ -32,9 +32,15 @@ Public Module DB
     ''' <summary>Grants the administrator the new entity in Setting.mdb (table AdminPermission).</summary>
     Public Sub SetSettingAdminPermission(ByVal entityName As String)
         Dim cmdCon As New DataAccess.CommandConnection(DataAccess.CommentionType.Setting, String.Empty)
-        DataAccess.cmdCommand("INSERT INTO AdminPermission (EntityName) VALUES (@p0)", cmdCon, entityName)
-        cmdCon.Transaction.Commit()
-        cmdCon.Connection.Close()
+        Try
+            DataAccess.cmdCommand("INSERT INTO AdminPermission (EntityName) VALUES (@p0)", cmdCon, entityName)
+            cmdCon.Transaction.Commit()
+        Catch
+            cmdCon.Transaction.Rollback()
+            Throw
+        Finally
+            cmdCon.Connection.Close()
+        End Try
     End Sub
 
 End Module

@@ -2,6 +2,8 @@ Imports Microsoft.Win32
 Imports VellaTix.Data.Setting
 Imports System.IO
 Imports xPlanToolkit.Windows.Form
+Imports System.Security.Cryptography
+Imports System.Text
 
 Namespace Rules
 Public Module Options
@@ -33,14 +35,17 @@ Public Module Options
                 RK_Client = Registry.LocalMachine.CreateSubKey("SOFTWARE\x-PLAN\WelleVel Update")
                 RK_Client.SetValue("Password", String.Empty)
             End If
-            Return CStr(RK_Client.GetValue("Password"))
+            ' Kept encrypted for the Windows user who saved it; a password saved in clear text before is read as it is.
+            Dim value As Object = RK_Client.GetValue("Password")
+            If TypeOf value Is Byte() Then Return Encoding.UTF8.GetString(ProtectedData.Unprotect(value, Nothing, DataProtectionScope.CurrentUser))
+            Return CStr(value)
         End Get
         Set(ByVal value As String)
             Dim RK_Client As RegistryKey = Registry.LocalMachine.OpenSubKey("SOFTWARE\x-PLAN\WelleVel Update", True)
             If IsNothing(RK_Client) Then
                 RK_Client = Registry.LocalMachine.CreateSubKey("SOFTWARE\x-PLAN\WelleVel Update")
             End If
-            RK_Client.SetValue("Password", value)
+            RK_Client.SetValue("Password", ProtectedData.Protect(Encoding.UTF8.GetBytes(value), Nothing, DataProtectionScope.CurrentUser))
         End Set
     End Property
 

@@ -47,6 +47,18 @@ Public Module Helpers
         VellaTix.Rules.Options.Password = "segreta"
     End Sub
 
+    ''' <summary>Runs the action while the update server stand-in answers from its catalogue as edit changes it.</summary>
+    Public Sub WithCatalogue(ByVal edit As Func(Of String, String), ByVal action As Action)
+        Dim catalogue As String = Path.Combine(RepositoryRoot, "stubs", "UpdateServer", "catalogue.xml")
+        Dim served As String = File.ReadAllText(catalogue)
+        File.WriteAllText(catalogue, edit(served))
+        Try
+            action()
+        Finally
+            File.WriteAllText(catalogue, served)
+        End Try
+    End Sub
+
     ''' <summary>Opens the main window as the program does and waits for its start-up checks.</summary>
     Public Function StartProgram() As VellaTix.frmMain
         Dim form As New VellaTix.frmMain()

@@ -7,10 +7,13 @@ Public Class SettingsTests
     Public Sub SavesCredentialsPathsAndCheckOnStartAndShowsThemWhenReopened()
         InstallSample()
         Dim otherServer As String = Path.Combine(SampleFolder, "OtherServer")
+        Registry.LocalMachine.CreateSubKey("SOFTWARE\x-PLAN\WelleVel Update").SetValue("Password", "vecchia")
         Using boxes As New MessageBoxes()
             Dim form As VellaTix.frmMain = StartProgram()
             Click(form.btnOptions)
             Dim page As VellaTix.Options = ShownPage(Of VellaTix.Options)(form)
+            ' A password saved in clear text before is still read.
+            Assert.Equal("vecchia", page.txtPassword.Text)
             page.txtUsername.Text = "MRossi"
             page.txtPassword.Text = "segreta"
             page.txtServerPath.Text = otherServer
@@ -24,6 +27,9 @@ Public Class SettingsTests
                          {page.txtUsername.Text, page.txtPassword.Text, page.txtServerPath.Text, page.txtWelleVel_DirectoryPath.Text})
             Assert.True(page.chkCheckOnLoad.Checked)
             Assert.Equal({"Opzioni...: Dati salvati."}, boxes.Seen)
+            ' The password is not kept in clear text in the registry.
+            Dim stored As Byte() = Assert.IsType(Of Byte())(Registry.LocalMachine.OpenSubKey("SOFTWARE\x-PLAN\WelleVel Update").GetValue("Password"))
+            Assert.DoesNotContain("segreta", Text.Encoding.UTF8.GetString(stored))
             form.Close()
         End Using
     End Sub

@@ -8,12 +8,16 @@ Public Class StartTests
             Assert.Equal("Versione: 1.0.0.0", form.lblVersion.Text)
             Assert.Equal("COMPLETA", form.lblUpdateType.Text)
 
-            Click(form.btnProfile) : ShownPage(Of VellaTix.Profile)(form)
-            Click(form.btnEntity) : ShownPage(Of VellaTix.Library)(form)
-            Click(form.btnCheck) : ShownPage(Of VellaTix.CheckUpdate)(form)
-            Click(form.btnHistory) : ShownPage(Of VellaTix.History)(form)
-            Click(form.btnRecoveryPoint) : ShownPage(Of VellaTix.RecoveryPoint)(form)
+            Dim start As Control() = form.pnlBody.Controls.Cast(Of Control)().ToArray()
+            Dim pages As New List(Of Control)
+            Click(form.btnProfile) : pages.Add(ShownPage(Of VellaTix.Profile)(form))
+            Click(form.btnEntity) : pages.Add(ShownPage(Of VellaTix.Library)(form))
+            Click(form.btnCheck) : pages.Add(ShownPage(Of VellaTix.CheckUpdate)(form))
+            Click(form.btnHistory) : pages.Add(ShownPage(Of VellaTix.History)(form))
+            Click(form.btnRecoveryPoint) : pages.Add(ShownPage(Of VellaTix.RecoveryPoint)(form))
             Click(form.btnOptions) : ShownPage(Of VellaTix.Options)(form)
+            ' What a link takes away, the start screen and each page before, is disposed.
+            Assert.All(start.Concat(pages), Sub(page) Assert.True(page.IsDisposed))
             Assert.Empty(boxes.Seen)
             form.Close()
         End Using
@@ -24,19 +28,15 @@ Public Class StartTests
         InstallSample()
         SaveSampleCredentials()
         VellaTix.Rules.Options.CheckOnLoad = True
-        Dim catalogue As String = Path.Combine(RepositoryRoot, "stubs", "UpdateServer", "catalogue.xml")
-        Dim served As String = File.ReadAllText(catalogue)
-        File.WriteAllText(catalogue, served.Replace("<VellaTix>1.0.0.0</VellaTix>", "<VellaTix>1.0.0.1</VellaTix>"))
-        Try
-            Using boxes As New MessageBoxes(DialogResult.No)
-                Dim form As VellaTix.frmMain = StartProgram()
-                Assert.True(form.IsDisposed)
-                Assert.Equal({"Controllo aggiornamento.: WelleVel Update non risulta essere aggiornato." & vbNewLine &
-                              "E' necessario scaricare l'ultima versione dal sito." & vbNewLine & vbNewLine & "Connettersi adesso?"}, boxes.Seen)
-            End Using
-        Finally
-            File.WriteAllText(catalogue, served)
-        End Try
+        WithCatalogue(Function(served) served.Replace("<VellaTix>1.0.0.0</VellaTix>", "<VellaTix>1.0.0.1</VellaTix>"),
+            Sub()
+                Using boxes As New MessageBoxes(DialogResult.No)
+                    Dim form As VellaTix.frmMain = StartProgram()
+                    Assert.True(form.IsDisposed)
+                    Assert.Equal({"Controllo aggiornamento.: WelleVel Update non risulta essere aggiornato." & vbNewLine &
+                                  "E' necessario scaricare l'ultima versione dal sito." & vbNewLine & vbNewLine & "Connettersi adesso?"}, boxes.Seen)
+                End Using
+            End Sub)
     End Sub
 
     <Fact>

@@ -60,6 +60,12 @@ Public Class UpdateTests
         InstallSample()
         SaveSampleCredentials()
         Dim served As String = Path.Combine(RepositoryRoot, "stubs", "UpdateServer", "files")
+        ' Installed files longer than the served ones are replaced whole, and a report gets its folder.
+        For Each longer As String In {Path.Combine("WelleVel", "WelleVel.exe"), Path.Combine("WelleVel", "WelleVel_SDK.dll"),
+                                      Path.Combine("WelleVel", "Library", "Anagrafica.dll"), Path.Combine("Server", "Empty", "Archivio.mdb")}
+            File.AppendAllText(Path.Combine(SampleFolder, longer), New String("x"c, 20000))
+        Next
+        Directory.Delete(Path.Combine(SampleFolder, "Server", "Report", "Fattura"), True)
         Using boxes As New MessageBoxes()
             Dim form As VellaTix.frmMain = StartProgram()
             Dim page As VellaTix.CheckUpdate = CheckNow(form)
@@ -102,15 +108,58 @@ Public Class UpdateTests
     Public Sub AnUpdateThatFailsIsMarkedAndTheOthersAreStillInstalled()
         InstallSample()
         SaveSampleCredentials()
-        File.WriteAllText(Path.Combine(SampleFolder, "Server", "Data", "Azienda1", "Archivio.mdb"), "not a database")
-        Using boxes As New MessageBoxes(DialogResult.Yes, DialogResult.Yes, DialogResult.No)
+        ' The archive update gets a second SQL command that fails after the first has changed the archive.
+        WithCatalogue(Function(served) served.Replace("</Data>", "<LibraryVersionSQL><IdLibraryVersionSQL>4</IdLibraryVersionSQL><IdLibraryVersion>7</IdLibraryVersion><SQLCommand>not a command</SQLCommand></LibraryVersionSQL></Data>"),
+            Sub()
+                Using boxes As New MessageBoxes(DialogResult.Yes, DialogResult.Yes, DialogResult.No)
+                    Dim form As VellaTix.frmMain = StartProgram()
+                    Dim page As VellaTix.CheckUpdate = CheckNow(form)
+                    Click(page.btnDone)
+                    Dim failed As ListViewItem() = page.lvLibrary.Items.Cast(Of ListViewItem)().Where(Function(item) item.ImageIndex <> 2).ToArray()
+                    Assert.Equal({"Archivio"}, failed.Select(Function(item) item.SubItems(1).Text))
+                    Assert.Equal(3, failed(0).ImageIndex)
+                    Assert.NotEmpty(failed(0).ToolTipText)
+                    form.Close()
+                End Using
+            End Sub)
+
+        ' The failed commands are rolled back and leave no archive locked.
+        For Each company As String In {"Azienda1", "Azienda2"}
+            Dim archive As New DataAccess.CommandConnection(DataAccess.CommentionType.Archive, "Archivio.mdb", company)
+            DataAccess.cmdCommand("ALTER TABLE Clienti ADD COLUMN Email TEXT", archive)
+            archive.Transaction.Commit()
+            archive.Connection.Close()
+        Next
+    End Sub
+
+    <Fact>
+    Public Sub AReportOfAnEntityWithAParentGoesIntoTheEntitysFolderUnderTheParent()
+        InstallSample()
+        SaveSampleCredentials()
+        WithCatalogue(Function(served) served.Replace("<EntityDescription>Report fattura</EntityDescription><EntityNameParent>", "<EntityDescription>Report fattura</EntityDescription><EntityNameParent>Vendite"),
+            Sub()
+                Using boxes As New MessageBoxes(DialogResult.Yes, DialogResult.Yes, DialogResult.No)
+                    Dim form As VellaTix.frmMain = StartProgram()
+                    Dim page As VellaTix.CheckUpdate = CheckNow(form)
+                    For Each item As ListViewItem In page.lvLibrary.Items
+                        item.Checked = (item.SubItems(1).Text = "Fattura")
+                    Next
+                    Click(page.btnDone)
+                    Assert.True(File.Exists(Path.Combine(SampleFolder, "Server", "Report", "Vendite", "Fattura", "Fattura.rpt")))
+                    form.Close()
+                End Using
+            End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub ACheckThatFailsShowsTheErrorOnceAndNotAnEmptyList()
+        InstallSample()
+        SaveSampleCredentials()
+        Using boxes As New MessageBoxes()
             Dim form As VellaTix.frmMain = StartProgram()
-            Dim page As VellaTix.CheckUpdate = CheckNow(form)
-            Click(page.btnDone)
-            Dim failed As ListViewItem() = page.lvLibrary.Items.Cast(Of ListViewItem)().Where(Function(item) item.ImageIndex <> 2).ToArray()
-            Assert.Equal({"Archivio"}, failed.Select(Function(item) item.SubItems(1).Text))
-            Assert.Equal(3, failed(0).ImageIndex)
-            Assert.NotEmpty(failed(0).ToolTipText)
+            WithCatalogue(Function(served) "not a catalogue", Sub() CheckNow(form))
+            Assert.Equal(2, boxes.Seen.Count)
+            Assert.StartsWith("Errore...: ", boxes.Seen.Last())
             form.Close()
         End Using
     End Sub
