@@ -362,7 +362,7 @@ Partial Public Class CheckUpdate
                         rowDT.EntityName = Path.GetFileNameWithoutExtension(fiTmp.FullName)
                         rowDT.IdType = 2          'DB common
                         rowDT.UpDateType = 1      'Libreria server
-                        rowDT.Version = Rules.DB.VersionString(Rules.DataAccess.CommentionType.Common, fiTmp.Name)
+                        rowDT.Version = Rules.DB.VersionString(Rules.DataAccess.ConnectionType.Common, fiTmp.Name)
                         retDT.Rows.Add(rowDT)
                         pbValue(pb.Value + 1)
                     End If
@@ -375,7 +375,7 @@ Partial Public Class CheckUpdate
                 rowDT.EntityName = "Setting"
                 rowDT.IdType = 2          'DB setting
                 rowDT.UpDateType = 1      'Libreria server
-                rowDT.Version = Rules.DB.VersionString(Rules.DataAccess.CommentionType.Setting, String.Empty)
+                rowDT.Version = Rules.DB.VersionString(Rules.DataAccess.ConnectionType.Setting, String.Empty)
                 retDT.Rows.Add(rowDT)
                 pbValue(pb.Value + 1)
 
@@ -387,7 +387,7 @@ Partial Public Class CheckUpdate
                     rowDT.EntityName = Path.GetFileNameWithoutExtension(fiTmp.FullName)
                     rowDT.IdType = 1          'DB Archivio
                     rowDT.UpDateType = 1      'Libreria server
-                    rowDT.Version = Rules.DB.VersionString(Rules.DataAccess.CommentionType.Archive, fiTmp.Name)
+                    rowDT.Version = Rules.DB.VersionString(Rules.DataAccess.ConnectionType.Archive, fiTmp.Name)
                     retDT.Rows.Add(rowDT)
                     pbValue(pb.Value + 1)
                 Next
@@ -577,8 +577,8 @@ Partial Public Class CheckUpdate
                         fsdb.Flush()
                         fsdb.Close()
                     Else
-                        SqlCommand(usr, pwd, item, CommentionType.Archive, DIarchive.Name)
-                        SetVersionDB(item, CommentionType.Archive, DIarchive.Name)
+                        SqlCommand(usr, pwd, item, ConnectionType.Archive, DIarchive.Name)
+                        SetVersionDB(item, ConnectionType.Archive, DIarchive.Name)
                     End If
                 Next
             Case 2 'DB Common
@@ -589,8 +589,8 @@ Partial Public Class CheckUpdate
                     DBfs.Close()
                     m_Logs.InsertLog(item.EntityName, "Installazione DB Common", item.EntityDescription, BitmapToBytes(imgList.Images(item.ImageIndex), Drawing.Imaging.ImageFormat.Png), Now)
                 Else
-                    Dim type As CommentionType = CommentionType.Common
-                    If item.FileName = "Setting.mdb" Then type = CommentionType.Setting
+                    Dim type As ConnectionType = ConnectionType.Common
+                    If item.FileName = "Setting.mdb" Then type = ConnectionType.Setting
 
                     SqlCommand(usr, pwd, item, type)
                     SetVersionDB(item, type)
@@ -615,7 +615,7 @@ Partial Public Class CheckUpdate
 #End Region
 
 #Region "SQL Command (DB Archive + DB Common)"
-    Private Sub SqlCommand(ByVal usr As String, ByVal pwd As String, ByVal item As CheckListViewItem, ByVal type As CommentionType, Optional ByVal ArchiveName As String = "")
+    Private Sub SqlCommand(ByVal usr As String, ByVal pwd As String, ByVal item As CheckListViewItem, ByVal type As ConnectionType, Optional ByVal ArchiveName As String = "")
         Dim DTcmd As LibraryVersionSQLDataTable = My.WebServices.WS_EntityUpdate.GetSQLCommand(usr, pwd, item.IdLibraryVersion)
 
         If DTcmd.Rows.Count > 0 Then
@@ -637,7 +637,7 @@ Partial Public Class CheckUpdate
 #End Region
 
 #Region "SetVersionDB Command (DB Archive + DB Common + Setting)"
-    Private Sub SetVersionDB(ByVal item As CheckListViewItem, ByVal type As CommentionType, Optional ByVal ArchiveName As String = "")
+    Private Sub SetVersionDB(ByVal item As CheckListViewItem, ByVal type As ConnectionType, Optional ByVal ArchiveName As String = "")
         Dim cmdCon As New Rules.DataAccess.CommandConnection(type, item.FileName, ArchiveName)
 
 

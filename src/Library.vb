@@ -58,7 +58,7 @@ Public Class Library
                     item.Text = Path.GetFileNameWithoutExtension(file.FullName)
                     item.Value = Path.GetFileNameWithoutExtension(file.FullName)
                     item.SubItems.Add("-")
-                    item.SubItems.Add(Rules.Common.VersionStringToVersion(Rules.DB.VersionString(Rules.DataAccess.CommentionType.Archive, file.Name)).ToString)
+                    item.SubItems.Add(Rules.Common.VersionStringToVersion(Rules.DB.VersionString(Rules.DataAccess.ConnectionType.Archive, file.Name)).ToString)
                     item.SubItems.Add("DB ARCHIVE")
                     item.ImageIndex = 2
                     lvLibrary.Items.Add(item)
@@ -73,7 +73,7 @@ Public Class Library
                         item.Text = Path.GetFileNameWithoutExtension(file.FullName)
                         item.Value = Path.GetFileNameWithoutExtension(file.FullName)
                         item.SubItems.Add("-")
-                        item.SubItems.Add(Rules.Common.VersionStringToVersion(Rules.DB.VersionString(Rules.DataAccess.CommentionType.Common, file.Name)).ToString)
+                        item.SubItems.Add(Rules.Common.VersionStringToVersion(Rules.DB.VersionString(Rules.DataAccess.ConnectionType.Common, file.Name)).ToString)
                         item.SubItems.Add("DB Common")
                         item.ImageIndex = 2
                         lvLibrary.Items.Add(item)

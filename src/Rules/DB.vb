@@ -7,7 +7,7 @@ Public Module DB
     ''' The database's version, "Major.Minor.Build.Revision", from the VersionMajor … VersionRevision
     ''' rows of its Settings table; a missing row counts as 0.
     ''' </summary>
-    Public Function VersionString(ByVal type As DataAccess.CommentionType, ByVal fileName As String) As String
+    Public Function VersionString(ByVal type As DataAccess.ConnectionType, ByVal fileName As String) As String
         Dim values As New Dictionary(Of String, String)
         Using con As DbConnection = DataAccess.Open(type, fileName), cmd As DbCommand = con.CreateCommand()
             cmd.CommandText = "SELECT SettingsName, SettingsValue FROM Settings"
@@ -31,7 +31,7 @@ Public Module DB
 
     ''' <summary>Grants the administrator the new entity in Setting.mdb (table AdminPermission).</summary>
     Public Sub SetSettingAdminPermission(ByVal entityName As String)
-        Dim cmdCon As New DataAccess.CommandConnection(DataAccess.CommentionType.Setting, String.Empty)
+        Dim cmdCon As New DataAccess.CommandConnection(DataAccess.ConnectionType.Setting, String.Empty)
         Try
             DataAccess.cmdCommand("INSERT INTO AdminPermission (EntityName) VALUES (@p0)", cmdCon, entityName)
             cmdCon.Transaction.Commit()

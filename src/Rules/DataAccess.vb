@@ -5,7 +5,7 @@ Namespace Rules
 Public Module DataAccess
 
     ''' <summary>Which WelleVel Server database a command goes to.</summary>
-    Public Enum CommentionType
+    Public Enum ConnectionType
         Archive
         Common
         Setting
@@ -16,7 +16,7 @@ Public Module DataAccess
         Public Connection As DbConnection
         Public Transaction As DbTransaction
 
-        Public Sub New(ByVal type As CommentionType, ByVal fileName As String, Optional ByVal archiveName As String = "")
+        Public Sub New(ByVal type As ConnectionType, ByVal fileName As String, Optional ByVal archiveName As String = "")
             Connection = Open(type, fileName, archiveName)
             Transaction = Connection.BeginTransaction()
         End Sub
@@ -27,12 +27,12 @@ Public Module DataAccess
     ''' ServerPath\Data\archiveName\fileName (Archive with a name) or ServerPath\Empty\fileName
     ''' (Archive without one), through the provider and connection string of the settings.
     ''' </summary>
-    Public Function Open(ByVal type As CommentionType, ByVal fileName As String, Optional ByVal archiveName As String = "") As DbConnection
+    Public Function Open(ByVal type As ConnectionType, ByVal fileName As String, Optional ByVal archiveName As String = "") As DbConnection
         Dim file As String
         Select Case type
-            Case CommentionType.Common
+            Case ConnectionType.Common
                 file = Path.Combine(Path.Combine(Options.ServerPath, "Common"), fileName)
-            Case CommentionType.Setting
+            Case ConnectionType.Setting
                 file = Path.Combine(Path.Combine(Options.ServerPath, "Common"), "Setting.mdb")
             Case Else
                 If archiveName = String.Empty Then

@@ -15,22 +15,22 @@ Public Class RulesTests
     <Fact>
     Public Sub EachKindOfDatabaseOpensItsOwnFile()
         InstallSample()
-        Dim archive As New DataAccess.CommandConnection(DataAccess.CommentionType.Archive, "Archivio.mdb", "Azienda1")
+        Dim archive As New DataAccess.CommandConnection(DataAccess.ConnectionType.Archive, "Archivio.mdb", "Azienda1")
         DB.SetSetting("VersionMajor", 5, archive)
         archive.Transaction.Commit()
         archive.Connection.Close()
-        Dim setting As New DataAccess.CommandConnection(DataAccess.CommentionType.Setting, "Tabelle.mdb")
+        Dim setting As New DataAccess.CommandConnection(DataAccess.ConnectionType.Setting, "Tabelle.mdb")
         DB.SetSetting("VersionMajor", 3, setting)
         setting.Transaction.Commit()
         setting.Connection.Close()
 
-        Using azienda1 As DbConnection = DataAccess.Open(DataAccess.CommentionType.Archive, "Archivio.mdb", "Azienda1"), command As DbCommand = azienda1.CreateCommand()
+        Using azienda1 As DbConnection = DataAccess.Open(DataAccess.ConnectionType.Archive, "Archivio.mdb", "Azienda1"), command As DbCommand = azienda1.CreateCommand()
             command.CommandText = "SELECT SettingsValue FROM Settings WHERE SettingsName = 'VersionMajor'"
             Assert.Equal("5", command.ExecuteScalar())
         End Using
-        Assert.Equal("1.0.0.0", DB.VersionString(DataAccess.CommentionType.Archive, "Archivio.mdb"))
-        Assert.Equal("3.0.0.0", DB.VersionString(DataAccess.CommentionType.Setting, ""))
-        Assert.Equal("1.0.0.0", DB.VersionString(DataAccess.CommentionType.Common, "Tabelle.mdb"))
+        Assert.Equal("1.0.0.0", DB.VersionString(DataAccess.ConnectionType.Archive, "Archivio.mdb"))
+        Assert.Equal("3.0.0.0", DB.VersionString(DataAccess.ConnectionType.Setting, ""))
+        Assert.Equal("1.0.0.0", DB.VersionString(DataAccess.ConnectionType.Common, "Tabelle.mdb"))
     End Sub
 
 End Class

@@ -89,16 +89,16 @@ Public Class UpdateTests
         Assert.Equal("1.1.0.0", Registry.LocalMachine.OpenSubKey("SOFTWARE\x-PLAN\WelleVel\Library\Anagrafica").GetValue("Version"))
 
         ' The archive that already existed was brought up by the SQL commands and its version set.
-        Using archive As DbConnection = DataAccess.Open(DataAccess.CommentionType.Archive, "Archivio.mdb", "Azienda2"), command As DbCommand = archive.CreateCommand()
+        Using archive As DbConnection = DataAccess.Open(DataAccess.ConnectionType.Archive, "Archivio.mdb", "Azienda2"), command As DbCommand = archive.CreateCommand()
             command.CommandText = "SELECT count(Email) FROM Clienti"
             Assert.Equal(0L, command.ExecuteScalar())
         End Using
-        Assert.Equal("1.1.0.0", DB.VersionString(DataAccess.CommentionType.Common, "Tabelle.mdb"))
-        Using setting As DbConnection = DataAccess.Open(DataAccess.CommentionType.Setting, ""), command As DbCommand = setting.CreateCommand()
+        Assert.Equal("1.1.0.0", DB.VersionString(DataAccess.ConnectionType.Common, "Tabelle.mdb"))
+        Using setting As DbConnection = DataAccess.Open(DataAccess.ConnectionType.Setting, ""), command As DbCommand = setting.CreateCommand()
             command.CommandText = "SELECT EntityName FROM AdminPermission"
             Assert.Equal("Magazzino", command.ExecuteScalar())
         End Using
-        Using common As DbConnection = DataAccess.Open(DataAccess.CommentionType.Common, "Tabelle.mdb"), command As DbCommand = common.CreateCommand()
+        Using common As DbConnection = DataAccess.Open(DataAccess.ConnectionType.Common, "Tabelle.mdb"), command As DbCommand = common.CreateCommand()
             command.CommandText = "SELECT Codice FROM Pagamenti"
             Assert.Equal("RD", command.ExecuteScalar())
         End Using
@@ -125,7 +125,7 @@ Public Class UpdateTests
 
         ' The failed commands are rolled back and leave no archive locked.
         For Each company As String In {"Azienda1", "Azienda2"}
-            Dim archive As New DataAccess.CommandConnection(DataAccess.CommentionType.Archive, "Archivio.mdb", company)
+            Dim archive As New DataAccess.CommandConnection(DataAccess.ConnectionType.Archive, "Archivio.mdb", company)
             DataAccess.cmdCommand("ALTER TABLE Clienti ADD COLUMN Email TEXT", archive)
             archive.Transaction.Commit()
             archive.Connection.Close()
