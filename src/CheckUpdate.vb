@@ -318,7 +318,7 @@ Partial Public Class CheckUpdate
                 rowDT.Description = "WelleVel"
                 rowDT.EntityName = "WelleVel"
                 rowDT.IdType = 3 'EXE
-                rowDT.UpDateType = 0 'Libreria entity (client) 
+                rowDT.UpDateType = Rules.Options.UpdateType.Client 'Libreria entity (client) 
                 rowDT.Version = Rules.Options.WelleVel_Version
                 retDT.Rows.Add(rowDT)
                 pbValue(pb.Value + 1)
@@ -328,7 +328,7 @@ Partial Public Class CheckUpdate
                 rowDT.Description = "WelleVel_SDK"
                 rowDT.EntityName = "WelleVel_SDK"
                 rowDT.IdType = 3 'EXE
-                rowDT.UpDateType = 0 'Libreria entity (client) 
+                rowDT.UpDateType = Rules.Options.UpdateType.Client 'Libreria entity (client) 
                 rowDT.Version = Rules.Options.WelleVel_SDK_Version
                 retDT.Rows.Add(rowDT)
                 pbValue(pb.Value + 1)
@@ -339,7 +339,7 @@ Partial Public Class CheckUpdate
                     rowDT.Description = item.GetValue("Description")
                     rowDT.EntityName = Split(item.Name, "\")(Split(item.Name, "\").Length - 1)
                     rowDT.IdType = 0 'DLL
-                    rowDT.UpDateType = 0 'Libreria entity (client) 
+                    rowDT.UpDateType = Rules.Options.UpdateType.Client 'Libreria entity (client) 
                     rowDT.Version = item.GetValue("Version")
                     retDT.Rows.Add(rowDT)
                     pbValue(pb.Value + 1)
@@ -361,7 +361,7 @@ Partial Public Class CheckUpdate
                         rowDT.Description = Path.GetFileNameWithoutExtension(fiTmp.FullName)
                         rowDT.EntityName = Path.GetFileNameWithoutExtension(fiTmp.FullName)
                         rowDT.IdType = 2          'DB common
-                        rowDT.UpDateType = 1      'Libreria server
+                        rowDT.UpDateType = Rules.Options.UpdateType.Server 'Libreria server
                         rowDT.Version = Rules.DB.VersionString(Rules.DataAccess.ConnectionType.Common, fiTmp.Name)
                         retDT.Rows.Add(rowDT)
                         pbValue(pb.Value + 1)
@@ -374,7 +374,7 @@ Partial Public Class CheckUpdate
                 rowDT.Description = "Setting"
                 rowDT.EntityName = "Setting"
                 rowDT.IdType = 2          'DB setting
-                rowDT.UpDateType = 1      'Libreria server
+                rowDT.UpDateType = Rules.Options.UpdateType.Server 'Libreria server
                 rowDT.Version = Rules.DB.VersionString(Rules.DataAccess.ConnectionType.Setting, String.Empty)
                 retDT.Rows.Add(rowDT)
                 pbValue(pb.Value + 1)
@@ -386,7 +386,7 @@ Partial Public Class CheckUpdate
                     rowDT.Description = Path.GetFileNameWithoutExtension(fiTmp.FullName)
                     rowDT.EntityName = Path.GetFileNameWithoutExtension(fiTmp.FullName)
                     rowDT.IdType = 1          'DB Archivio
-                    rowDT.UpDateType = 1      'Libreria server
+                    rowDT.UpDateType = Rules.Options.UpdateType.Server 'Libreria server
                     rowDT.Version = Rules.DB.VersionString(Rules.DataAccess.ConnectionType.Archive, fiTmp.Name)
                     retDT.Rows.Add(rowDT)
                     pbValue(pb.Value + 1)
@@ -507,8 +507,8 @@ Partial Public Class CheckUpdate
 #Region "Silent Update"
     Private Sub Install(ByVal item As CheckListViewItem, ByVal ms As System.IO.MemoryStream, ByVal usr As String, ByVal pwd As String)
         Select Case item.UpDateType
-            Case 0 : InstallClient(item, ms)
-            Case 1 : InstallServer(item, ms, usr, pwd)
+            Case Rules.Options.UpdateType.Client : InstallClient(item, ms)
+            Case Rules.Options.UpdateType.Server : InstallServer(item, ms, usr, pwd)
         End Select
     End Sub
     Private Sub InstallClient(ByVal item As CheckListViewItem, ByVal ms As System.IO.MemoryStream)
