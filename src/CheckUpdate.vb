@@ -434,22 +434,22 @@ Partial Public Class CheckUpdate
                 pb.Value = 0
                 pb.Maximum = lvLibrary.CheckedItems.Count
                 m_Logs.InsertLog("Aggiornamenti", "Installazione aggiornamenti", "Aggiornamenti " & CountCurrent & " su " & lvLibrary.Items.Count & " disponibili", BitmapToBytes(My.Resources.update_small, Drawing.Imaging.ImageFormat.Png), Now)
-                For Each item As ListViewItem In lvLibrary.Items
+                For Each item As CheckListViewItem In lvLibrary.Items
                     If item.Checked Then
                         If item.ImageIndex > 3 Then
                             Try
                                 lblCount.Text = CountCurrent & " su " & lvLibrary.Items.Count & " aggiornamenti"
                                 lblAction.Text = "Download dell'entità: " & item.SubItems(1).Text & " in corso..."
                                 item.ImageIndex = 0
-                                Dim ms As System.IO.MemoryStream = Download(CType(item, CheckListViewItem).IdLibraryVersion, CType(item, CheckListViewItem).FileLength)
+                                Dim ms As System.IO.MemoryStream = Download(item.IdLibraryVersion, item.FileLength)
                                 lblAction.Text = "Installazione dell'entità: " & item.SubItems(1).Text & " in corso..."
                                 item.ImageIndex = 1
-                                Install(CType(item, CheckListViewItem), ms, UsrCurrent, PwdCurrent)
+                                Install(item, ms, UsrCurrent, PwdCurrent)
                                 item.ImageIndex = 2
                                 pb.Value += 1
                                 CountCurrent -= 1
                             Catch ex As Exception
-                                EventLog1.WriteEntry("Install EntityName=" & CType(item, CheckListViewItem).EntityName & " Type=" & CType(item, CheckListViewItem).IdType & ": " & ex.Message, EventLogEntryType.Error)
+                                EventLog1.WriteEntry("Install EntityName=" & item.EntityName & " Type=" & item.IdType & ": " & ex.Message, EventLogEntryType.Error)
                                 item.ImageIndex = 3
                                 item.ToolTipText = ex.Message
                             End Try
@@ -485,11 +485,10 @@ Partial Public Class CheckUpdate
         pbAction.Maximum = FileLenght
         Dim HTTP As New xPlanToolkit.Net.HTTP
         AddHandler HTTP.Read, AddressOf Download_Read
-        Dim Ms As System.IO.MemoryStream = HTTP.HTTP_DownloadFile(My.Settings.UpdateServerUrl & "page/_utility/action.aspx?" & _
-                                                                  "type=LIBRARYVERSION" & _
-                                                                  "&IdLibraryVersion=" & IdLibraryVersion & _
-                                                                  "&usr=" & Rules.Options.Username)
-        Return Ms
+        Return HTTP.HTTP_DownloadFile(My.Settings.UpdateServerUrl & "page/_utility/action.aspx?" & _
+                                      "type=LIBRARYVERSION" & _
+                                      "&IdLibraryVersion=" & IdLibraryVersion & _
+                                      "&usr=" & Rules.Options.Username)
     End Function
     Private Sub Download_Read(ByVal bytesRead As Integer)
         Try
@@ -522,8 +521,7 @@ Partial Public Class CheckUpdate
                     If Not DIinstall.Exists Then DIinstall.Create()
                 End If
 
-                Dim load As Boolean = False
-                load = Not File.Exists(Path.Combine(DIinstall.FullName, item.FileName))
+                Dim load As Boolean = Not File.Exists(Path.Combine(DIinstall.FullName, item.FileName))
                 Using fs As FileStream = File.Create(Path.Combine(DIinstall.FullName, item.FileName))
                     ms.WriteTo(fs)
                     fs.Flush()
