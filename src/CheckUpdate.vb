@@ -50,7 +50,7 @@ Partial Public Class CheckUpdate
 #End Region
 
 #Region "Check Update"
-    Friend Sub Check(Optional whitQuestion As Boolean = True)
+    Friend Sub Check(Optional withQuestion As Boolean = True)
         Dim frm As frmMain = ParentForm
         If Rules.Options.Username = String.Empty Or Rules.Options.Password = String.Empty Then
             frm.btnOptions_LinkClicked(frm.btnRecoveryPoint, Nothing)
@@ -61,8 +61,8 @@ Partial Public Class CheckUpdate
                     MessageBox.Dialog.Show("La rete non risulta disponibile.", "Errore...", MessageBoxButtons.OK, MessageBox.Dialog.Icon.Stop)
                 Else
                     Dim result As DialogResult
-                    If whitQuestion Then result = MessageBox.Dialog.Show("Verificare la disponibilità di nuovi aggiornamenti?", "Rchiesta aggiornamenti...", MessageBoxButtons.YesNo, MessageBox.Dialog.Icon.Question)
-                    If whitQuestion = False OrElse result = Windows.Forms.DialogResult.Yes Then
+                    If withQuestion Then result = MessageBox.Dialog.Show("Verificare la disponibilità di nuovi aggiornamenti?", "Rchiesta aggiornamenti...", MessageBoxButtons.YesNo, MessageBox.Dialog.Icon.Question)
+                    If withQuestion = False OrElse result = Windows.Forms.DialogResult.Yes Then
                         frm.pnlButton.Enabled = False
                         frm.Cursor =  Cursors.WaitCursor
 
@@ -480,9 +480,9 @@ Partial Public Class CheckUpdate
 #End Region
 
 #Region "Download"
-    Private Function Download(ByVal IdLibraryVersion As Integer, ByVal FileLenght As Integer) As System.IO.MemoryStream
+    Private Function Download(ByVal IdLibraryVersion As Integer, ByVal FileLength As Integer) As System.IO.MemoryStream
         pbAction.Value = 0
-        pbAction.Maximum = FileLenght
+        pbAction.Maximum = FileLength
         Dim HTTP As New xPlanToolkit.Net.HTTP
         AddHandler HTTP.Read, AddressOf Download_Read
         Return HTTP.HTTP_DownloadFile(My.Settings.UpdateServerUrl & "page/_utility/action.aspx?" & _
