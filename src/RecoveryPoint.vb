@@ -181,15 +181,15 @@ Partial Public Class RecoveryPoint
     Private Sub btnRecovery_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnRecovery.Click
         Try
 
-            Dim recoveryDir As ListViewItem = CType(Me.lv.Tag, ListViewItem)
+            Dim recoveryItem As ListViewItem = CType(Me.lv.Tag, ListViewItem)
 
             ' lv.Tag is Nothing when no snapshot has been selected since the control was created.
-            If IsNothing(recoveryDir) Then
+            If IsNothing(recoveryItem) Then
                 Throw New Exception("Selezionare un punto di ripristino.")
             End If
 
-            If Dialog.Show("Sei sicuro?", "Ripristinare il punto: " & recoveryDir.Text, MessageBoxButtons.YesNo, Dialog.Icon.Information) = Windows.Forms.DialogResult.Yes Then
-                Dim d As DirectoryInfo = CType(recoveryDir.Tag, DirectoryInfo)
+            If Dialog.Show("Sei sicuro?", "Ripristinare il punto: " & recoveryItem.Text, MessageBoxButtons.YesNo, Dialog.Icon.Information) = Windows.Forms.DialogResult.Yes Then
+                Dim d As DirectoryInfo = CType(recoveryItem.Tag, DirectoryInfo)
 
                 If Rules.Options.Update = Rules.Options.UpdateType.Client Or Rules.Options.Update = Rules.Options.UpdateType.Both Then
 

@@ -195,12 +195,12 @@ Public Module Options
 
     Public Property WelleVel_Version() As String
         Get
-            Dim path As String = String.Empty
+            Dim version As String = String.Empty
             Dim RK_Client As RegistryKey = Registry.LocalMachine.OpenSubKey("SOFTWARE\x-PLAN\WelleVel", True)
             If Not IsNothing(RK_Client) Then
-                path = CStr(RK_Client.GetValue("WelleVel_Version"))
+                version = CStr(RK_Client.GetValue("WelleVel_Version"))
             End If
-            Return path
+            Return version
         End Get
         Set(ByVal value As String)
             Dim RK_Client As RegistryKey = Registry.LocalMachine.OpenSubKey("SOFTWARE\x-PLAN\WelleVel", True)
@@ -212,12 +212,12 @@ Public Module Options
 
     Public Property WelleVel_SDK_Version() As String
         Get
-            Dim path As String = String.Empty
+            Dim version As String = String.Empty
             Dim RK_Client As RegistryKey = Registry.LocalMachine.OpenSubKey("SOFTWARE\x-PLAN\WelleVel", True)
             If Not IsNothing(RK_Client) Then
-                path = CStr(RK_Client.GetValue("WelleVel_SDK_Version"))
+                version = CStr(RK_Client.GetValue("WelleVel_SDK_Version"))
             End If
-            Return path
+            Return version
         End Get
         Set(ByVal value As String)
             Dim RK_Client As RegistryKey = Registry.LocalMachine.OpenSubKey("SOFTWARE\x-PLAN\WelleVel", True)
