@@ -310,8 +310,6 @@ Partial Public Class CheckUpdate
 
             'Genero DT
             If Rules.Options.Update = Rules.Options.UpdateType.Client Or Rules.Options.Update = Rules.Options.UpdateType.Both Then
-                Dim DIwellevelPath As New DirectoryInfo(Rules.Options.WelleVel_DirectoryPath)
-
                 Dim rowDT As LibraryVersionRow
                 rowDT = CType(retDT.NewRow, LibraryVersionRow)
                 rowDT.DateVersion = Microsoft.VisualBasic.Today
